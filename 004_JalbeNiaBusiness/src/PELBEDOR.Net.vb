@@ -165,7 +165,7 @@ Public Class PELBEDOR_Net
     ''' </summary>
     Public Function get_ECRSetup() As ECRSetUp
         Try
-            Return convertECRSetUpToNet(myPELBEDOR.ECRSetup)
+            Return convertECRSetUpToNet(myPELBEDOR.ECR_Setup)
 
         Catch ex As Exception
             Throw ex
@@ -173,6 +173,20 @@ Public Class PELBEDOR_Net
         End Try
 
     End Function
+
+    ''' <summary>
+    ''' Hands the component a copy, so changing ECRInfo afterwards does not change its setup.
+    ''' </summary>
+    Public Sub set_ECR_Setup(ByVal ECRInfo As ECRSetUp)
+        Try
+            myPELBEDOR.ECR_Setup = convertECRSetUpToVB6(ECRInfo)
+
+        Catch ex As Exception
+            Throw ex
+
+        End Try
+
+    End Sub
 
     ''' <summary>
     ''' The enum is handed over by its number, so the values in ECRPictureModels are what the
@@ -241,7 +255,7 @@ Public Class PELBEDOR_Net
                     ' Description is a structure, so it is never Nothing. Only its strings and
                     ' ItemCode can be Nothing, and those pass through convertNothingToVB6 so the
                     ' component always gets a string.
-                    myPELBEDOR.Print_Bill_Item(convertNothingToVB6(Bill_ToPrint.Items(I).ItemCode), convertNothingToVB6(Bill_ToPrint.Items(I).Description.Description_1), convertNothingToVB6(Bill_ToPrint.Items(I).Description.Description_2), 10, 0, 20, 1)
+                    myPELBEDOR.Print_Bill_Item(convertNothingToVB6(Bill_ToPrint.Items(I).ItemCode), convertNothingToVB6(Bill_ToPrint.Items(I).Description.Description_1), convertNothingToVB6(Bill_ToPrint.Items(I).Description.Description_2), Bill_ToPrint.Items(I).SubTotal, Bill_ToPrint.Items(I).Discount, Bill_ToPrint.Items(I).TAX, Bill_ToPrint.Items(I).Quantity)
                 Next
                 ' The returned text is read from Print_Bill_Legacy before Print_Bill_Close runs.
                 Print_Bill = myPELBEDOR.Print_Bill_Legacy()

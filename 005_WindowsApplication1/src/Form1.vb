@@ -1,8 +1,8 @@
-Imports INFO2000.Business
+Imports JalbeNia.Business
 
 Public Class Form1
 
-    Private WithEvents PELBEDOR_1 As New INFO2000.Business.PELBEDOR_Net
+    Private WithEvents PELBEDOR_1 As New JalbeNia.Business.PELBEDOR_Net
 
     Private Sub Log(ByVal Message As String)
 
@@ -17,7 +17,7 @@ Public Class Form1
 
     End Sub
 
-    Private ReadOnly Property ECR() As PELBEDOR_Net.ECRModel
+    Private ReadOnly Property ECR() As PELBEDOR_Net.ECRType
         Get
             Dim S() As String
             ' The combo text must contain ";enum=" followed by the model number, or S(1) throws.
@@ -35,29 +35,28 @@ Public Class Form1
 
         Dim setp As New PELBEDOR_Net.ECRSetUp
 
-        setp.ECRModel = ECR
+        setp.ECR = ECR
 
         ' The port and line settings are fixed here: COM4, 9600 baud, 8 data bits, no parity, 1
         ' stop bit.
-        setp.COM.Port = PELBEDOR_Net.COMPort.COM4
-        setp.COM.Speed = PELBEDOR_Net.COMSpeed.Speed9600
-        setp.COM.Parity = PELBEDOR_Net.COMParity.none
-        setp.COM.DataBits = PELBEDOR_Net.COMDataBits.Eight
-        setp.COM.StopBits = PELBEDOR_Net.COMStopBits.One
-        setp.COM.TimeOut = 10000
+        setp.COM_Port = PELBEDOR_Net.COMPort.COM4
+        setp.COM_Speed = PELBEDOR_Net.ComSpeed.Bps_9600
+        setp.COM_Parity = PELBEDOR_Net.ComParity.None
+        setp.COM_DataBits = PELBEDOR_Net.ComDataBits.Bits_8
+        setp.COM_StopBits = PELBEDOR_Net.ComStopBits.StopBits_1
 
-        setp.ECRDetails.SAREMA_MWCR_SICO_ELSI_IBM_EntrySeries_XonXoff.PLU.PLU1 = 20
-        setp.ECRDetails.SAREMA_MWCR_SICO_ELSI_IBM_EntrySeries_XonXoff.PLU.PLU2 = 20
-        setp.ECRDetails.SAREMA_MWCR_SICO_ELSI_IBM_EntrySeries_XonXoff.PLU.PLU3 = 20
-        setp.ECRDetails.SAREMA_MWCR_SICO_ELSI_IBM_EntrySeries_XonXoff.PLU.PLU4 = 20
-        setp.ECRDetails.SAREMA_MWCR_SICO_ELSI_IBM_EntrySeries_XonXoff.PLU.PLU5 = 20
-        setp.ECRDetails.SAREMA_MWCR_SICO_ELSI_IBM_EntrySeries_XonXoff.PLU.PLU6 = 20
-        setp.ECRDetails.SAREMA_MWCR_SICO_ELSI_IBM_EntrySeries_XonXoff.PLU.PLU7 = 20
-        setp.ECRDetails.SAREMA_MWCR_SICO_ELSI_IBM_EntrySeries_XonXoff.PLU.PLU8 = 20
-        setp.ECRDetails.SAREMA_MWCR_SICO_ELSI_IBM_EntrySeries_XonXoff.PLU.PLU9 = 20
-        setp.ECRDetails.SAREMA_MWCR_SICO_ELSI_IBM_EntrySeries_XonXoff.PLU.PLU10 = 20
+        setp.ECRDetails.SaremaXonXoff.PLU.PLU1 = 20
+        setp.ECRDetails.SaremaXonXoff.PLU.PLU2 = 20
+        setp.ECRDetails.SaremaXonXoff.PLU.PLU3 = 20
+        setp.ECRDetails.SaremaXonXoff.PLU.PLU4 = 20
+        setp.ECRDetails.SaremaXonXoff.PLU.PLU5 = 20
+        setp.ECRDetails.SaremaXonXoff.PLU.PLU6 = 20
+        setp.ECRDetails.SaremaXonXoff.PLU.PLU7 = 20
+        setp.ECRDetails.SaremaXonXoff.PLU.PLU8 = 20
+        setp.ECRDetails.SaremaXonXoff.PLU.PLU9 = 20
+        setp.ECRDetails.SaremaXonXoff.PLU.PLU10 = 20
 
-        PELBEDOR_1.ECR_Setup = setp
+        PELBEDOR_1.set_ECR_Setup(setp)
 
     End Sub
 
@@ -89,7 +88,7 @@ Public Class Form1
 
         PrepareECR()
 
-        Dim setup = PELBEDOR_1.ECRSetup
+        Dim setup = PELBEDOR_1.get_ECRSetup
 
     End Sub
 
@@ -122,11 +121,11 @@ Public Class Form1
         ' discount), or Items(4) throws. A blank or trailing empty line counts too. Fields six and
         ' seven are optional descriptions.
         B = Split(Text_ToPrint.Text, vbCrLf)
-        Bill.Items = New List(Of PELBEDOR_Net.Item)
-        Dim Item As New PELBEDOR_Net.Item
+        ReDim Bill.Items(B.Length - 1)
 
         For I = 0 To B.Length - 1
 
+            Dim Item As New PELBEDOR_Net.Item
             Items = Split(B(I), ",")
             Item.ItemCode = Items(0)
             ' Val reads the leading number and always uses a period as the decimal point, whatever
@@ -143,7 +142,7 @@ Public Class Form1
             If Items.Length > 6 Then _
             Item.Description.Description_2 = Items(6)
 
-            Bill.Items.Add(Item)
+            Bill.Items(I) = Item
 
         Next
 
@@ -154,50 +153,51 @@ Public Class Form1
         Bill.BillPayment.Payed = Text_TotalPayed.Text
         Bill.BillPayment.PaymentType = Text_PaymentType.Text
 
-        ' A False return only shows this box. Detailed errors arrive through the Errors event.
-        If Not PELBEDOR_1.Print_Bill(Bill) Then _
+        ' Nothing comes back only when nothing was sent, and then this box shows. Detailed errors
+        ' arrive through the Errors event.
+        If PELBEDOR_1.Print_Bill(Bill) Is Nothing Then _
             MsgBox("Problem printing", MsgBoxStyle.Exclamation)
 
 
     End Sub
 
-    Private Sub PELBEDOR_1_Change(ByVal Source As String, ByVal Time As String, ByVal Money As Decimal) Handles PELBEDOR_1.Change
+    Private Sub PELBEDOR_1_Change(ByVal Money As Decimal) Handles PELBEDOR_1.Change
 
         Log("Return to the customer: " & Money)
 
     End Sub
 
-    Private Sub PELBEDOR_1_Errors(ByVal Source As String, ByVal Time As String, ByVal Message As String) Handles PELBEDOR_1.Errors
+    Private Sub PELBEDOR_1_Errors(ByVal Message As String) Handles PELBEDOR_1.Errors
 
         MsgBox(Message, MsgBoxStyle.Exclamation)
 
     End Sub
 
-    Private Sub PELBEDOR_1_GrandTotal(ByVal Source As String, ByVal Time As String, ByVal Money As Decimal) Handles PELBEDOR_1.GrandTotal
+    Private Sub PELBEDOR_1_GrandTotal(ByVal Money As Decimal) Handles PELBEDOR_1.GrandTotal
 
         Log("Customer should pay: " & Money)
 
     End Sub
 
-    Private Sub PELBEDOR_1_LicenseMessage(ByVal Source As String, ByVal Time As String, ByVal Message As String) Handles PELBEDOR_1.LicenseMessage
+    Private Sub PELBEDOR_1_LicenseMessage(ByVal Message As String) Handles PELBEDOR_1.LicenseMessage
 
         Log(Message)
 
     End Sub
 
-    Private Sub PELBEDOR_1_Message(ByVal Source As String, ByVal Time As String, ByVal Message As String) Handles PELBEDOR_1.Message
+    Private Sub PELBEDOR_1_Message(ByVal Message As String) Handles PELBEDOR_1.Message
 
         Log(Message)
 
     End Sub
 
-    Private Sub PELBEDOR_1_Printing(ByVal Source As String, ByVal Time As String, ByVal Message As String) Handles PELBEDOR_1.Printing
+    Private Sub PELBEDOR_1_Printing(ByVal Message As String) Handles PELBEDOR_1.Printing
 
         Log(Message)
 
     End Sub
 
-    Private Sub PELBEDOR_1_SetUp(ByVal Source As String, ByVal Time As String, ByVal Information As String) Handles PELBEDOR_1.SetUp
+    Private Sub PELBEDOR_1_SetUp(ByVal Information As String) Handles PELBEDOR_1.SetUp
 
         Log(Information)
 
@@ -207,12 +207,12 @@ Public Class Form1
 
         Me.Text = PELBEDOR_1.Version
 
-        For Each ecrEntry As PELBEDOR_Net.ECR In PELBEDOR_1.ECRModels
-            Combo_ECR.Items.Add(ecrEntry.OriginalSignature)
+        For Each ecrEntry As PELBEDOR_Net.ECRType In [Enum].GetValues(GetType(PELBEDOR_Net.ECRType))
+            Combo_ECR.Items.Add(ecrEntry.ToString() & ";enum=" & CInt(ecrEntry))
             ' This preselects that model when its entry is present. Otherwise the text stays unset
             ' and reading ECR throws.
-            If ecrEntry.Key = PELBEDOR_Net.ECRModel.ECRModel_SAREMA_MWCR_SICO_ELSI_IBM_EntrySeries_XonXoff Then
-                Combo_ECR.Text = ecrEntry.OriginalSignature
+            If ecrEntry = PELBEDOR_Net.ECRType.Sarema_XonXoff Then
+                Combo_ECR.Text = ecrEntry.ToString() & ";enum=" & CInt(ecrEntry)
             End If
         Next
 

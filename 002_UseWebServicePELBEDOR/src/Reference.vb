@@ -681,3 +681,153 @@ Public Class KabelTenders
         End Set
     End Property
 End Class
+
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub Print_BillCompletedEventHandler(ByVal sender As Object, ByVal e As Print_BillCompletedEventArgs)
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub get_ECR_SetUpSuggestedCompletedEventHandler(ByVal sender As Object, ByVal e As get_ECR_SetUpSuggestedCompletedEventArgs)
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub get_ECR_FirmwareCompletedEventHandler(ByVal sender As Object, ByVal e As get_ECR_FirmwareCompletedEventArgs)
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub get_PictureCompletedEventHandler(ByVal sender As Object, ByVal e As get_PictureCompletedEventArgs)
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub Open_DrawerCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub ECR_ResetCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub ShowMessageCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub get_ECRSetupCompletedEventHandler(ByVal sender As Object, ByVal e As get_ECRSetupCompletedEventArgs)
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")>  _
+Public Delegate Sub set_ECR_SetupCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3053"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://pos-services.example/WebServices/")>  _
+Public Enum Drawers
+    
+    '''<remarks/>
+    Drawer1
+    
+    '''<remarks/>
+    Drawer2
+    
+    '''<remarks/>
+    Drawer3
+End Enum
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3053"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://pos-services.example/WebServices/")>  _
+Public Enum COMPort
+    
+    '''<remarks/>
+    COM1
+    
+    '''<remarks/>
+    COM2
+    
+    '''<remarks/>
+    COM3
+    
+    '''<remarks/>
+    COM4
+    
+    '''<remarks/>
+    COM5
+    
+    '''<remarks/>
+    COM6
+    
+    '''<remarks/>
+    COM7
+    
+    '''<remarks/>
+    COM8
+    
+    '''<remarks/>
+    COM9
+End Enum
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3053"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://pos-services.example/WebServices/")>  _
+Public Enum COMDataBits
+    
+    '''<remarks/>
+    Bits_4
+    
+    '''<remarks/>
+    Bits_5
+    
+    '''<remarks/>
+    Bits_6
+    
+    '''<remarks/>
+    Bits_7
+    
+    '''<remarks/>
+    Bits_8
+End Enum
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3053"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://pos-services.example/WebServices/")>  _
+Public Enum COMStopBits
+    
+    '''<remarks/>
+    StopBits_0
+    
+    '''<remarks/>
+    StopBits_1
+    
+    '''<remarks/>
+    StopBits_2
+End Enum
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3053"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://pos-services.example/WebServices/")>  _
+Public Enum COMParity
+    
+    '''<remarks/>
+    Even
+    
+    '''<remarks/>
+    Odd
+    
+    '''<remarks/>
+    None
+End Enum
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3053"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://pos-services.example/WebServices/")>  _
+Public Class ColorPalette
+End Class

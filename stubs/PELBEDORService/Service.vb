@@ -57,12 +57,14 @@ Public Module Service
         Catch ex As Exception
             Console.WriteLine("Fault: " & ex.Message)
             Context.Response.StatusCode = 500
-            Body = New XElement(XName.Get("Fault", SoapNs), New XElement("faultcode", "soap:Client"), New XElement("faultstring", ex.Message))
+            Body = New XElement(XName.Get("Fault", SoapNs), New XElement("faultcode", "soap:Client"), New XElement("faultstring", ex.Message), New XElement("detail"))
         End Try
         Dim Envelope As New XElement(XName.Get("Envelope", SoapNs), New XAttribute(XNamespace.Xmlns + "soap", SoapNs), New XElement(XName.Get("Body", SoapNs), Body))
-        Dim Bytes() As Byte = Text.Encoding.UTF8.GetBytes(Envelope.ToString(SaveOptions.DisableFormatting))
         Context.Response.ContentType = "text/xml; charset=utf-8"
-        Context.Response.OutputStream.Write(Bytes, 0, Bytes.Length)
+        ' Line breaks are written as character references, so a bill's text arrives as it was.
+        Using Writer As XmlWriter = XmlWriter.Create(Context.Response.OutputStream, New XmlWriterSettings With {.Encoding = New Text.UTF8Encoding(False), .NewLineHandling = NewLineHandling.Entitize})
+            Envelope.Save(Writer)
+        End Using
         Context.Response.Close()
     End Sub
 

@@ -122,7 +122,9 @@ Public Class MainClass
     ''' </summary>
     Public Function Picture(ByVal ECR As ECRPictureModels) As Object Implements Main.Picture
         Logged("Picture " & ECR.ToString())
-        Return New Bitmap(120, 90)
+        Dim Placeholder As New Bitmap(120, 90)
+        Graphics.FromImage(Placeholder).Clear(Color.White)
+        Return Placeholder
     End Function
 
     Public Sub Open_Drawer(ByVal Drawer As Integer) Implements Main.Open_Drawer

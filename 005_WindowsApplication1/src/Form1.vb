@@ -120,7 +120,7 @@ Public Class Form1
         ' Each line must hold at least five comma-separated fields (code, subtotal, tax, quantity,
         ' discount), or Items(4) throws. A blank or trailing empty line counts too. Fields six and
         ' seven are optional descriptions.
-        B = Split(Text_ToPrint.Text, vbCrLf)
+        B = Text_ToPrint.Lines
         ReDim Bill.Items(B.Length - 1)
 
         For I = 0 To B.Length - 1

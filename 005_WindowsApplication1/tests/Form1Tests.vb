@@ -43,6 +43,18 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub PrintBill_TypedUnderMono_TakesEachLineAsAnItem()
+        ' Enter in a multiline box under Mono ends a line with a line feed alone.
+        Find(Of TextBox)("Text_ToPrint").Text = "A,5,10,3,0" & vbLf & "B,2.5,4,4,20,Milk,Fresh"
+        Find(Of TextBox)("Text_TotalPayed").Text = "30"
+        Find(Of Button)("Command_Bill").PerformClick()
+        Dim Log As String = Find(Of TextBox)("Text_log").Text
+        Assert.Contains("Customer should pay: 23", Log)
+        Assert.Contains("Return to the customer: 7", Log)
+        Assert.Contains("B Milk Fresh 4 x", Log)
+    End Sub
+
+    <Fact>
     Public Sub ChoosingAModel_ShowsItsPicture()
         Dim Picture As PictureBox = Find(Of PictureBox)("PictureBox_ECR")
         Picture.Image = Nothing

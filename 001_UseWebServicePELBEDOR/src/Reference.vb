@@ -213,9 +213,9 @@ Public Class PELBEDOR
     End Sub
     
     <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ecr-service.example/WebServices/get_Picture", RequestNamespace:="http://ecr-service.example/WebServices/", ResponseNamespace:="http://ecr-service.example/WebServices/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-    Public Function get_Picture(ByVal ECR As ECRModel) As System.Drawing.Image
+    Public Function get_Picture(ByVal ECR As ECRModel) As Image
         Dim results() As Object = Me.Invoke("get_Picture", New Object() {ECR})
-        Return CType(results(0),System.Drawing.Image)
+        Return CType(results(0),Image)
     End Function
     
     Public Overloads Sub get_PictureAsync(ByVal ECR As ECRModel)

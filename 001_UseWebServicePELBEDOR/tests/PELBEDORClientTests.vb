@@ -74,7 +74,9 @@ Public Class PELBEDORClientTests
 
     <Fact>
     Public Sub Picture_HoldsNoImage()
-        Assert.Null(Client.get_Picture(ECRModel.RCH_G3000))
+        ' The service's own Image, as the Async form's Result gives it.
+        Dim Picture As Image = Client.get_Picture(ECRModel.RCH_G3000)
+        Assert.Null(Picture)
     End Sub
 
     <Fact>

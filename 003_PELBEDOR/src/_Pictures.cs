@@ -1,4 +1,3 @@
-using PELBEDOR;
 using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 

@@ -611,7 +611,7 @@ Public Class PELBEDOR_Net
 #End Region
 
 #Region "ECR Details"
-#Region "ECR Detials Types"
+#Region "ECR Details Types"
 
     Public Structure ECR_Details
         Public SaremaXonXoff As SaremaXonXoffDetails

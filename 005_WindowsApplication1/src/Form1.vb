@@ -130,7 +130,7 @@ Public Class Form1
             Item.ItemCode = Items(0)
             ' Val reads the leading number and always uses a period as the decimal point, whatever
             ' the culture. "10.35" gives 10.35, and non-numeric text gives 0.
-            Item.SubTotal = (Val(Items(1)))
+            Item.SubTotal = Val(Items(1))
             Item.TAX = Val(Items(2))
             Item.Quantity = Val(Items(3))
             Item.Discount = Val(Items(4))
